@@ -389,7 +389,7 @@ Public Class FrmMain
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click, Button14.Click
         Try
             Dim reg As Microsoft.Win32.RegistryKey
-            reg = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+            reg = My.Computer.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
             Shell("Taskkill /IM Winflogmiddlemouse.exe /F", vbHide)
             reg.DeleteValue("WinFlog", False)
             MessageBox.Show("The setting(s) has been removed", "WinFlog", MessageBoxButtons.OK, MessageBoxIcon.Information)
