@@ -49,7 +49,7 @@ Public Class FrmMainTests
 
     ''' <summary>Clicks a control of the main window and returns the texts of the boxes it showed.</summary>
     Private Function Click(ByVal name As String) As String()
-        Dim control As Control = Window.Controls.Find(name, True)(0)
+        Dim control As Control = Find(name)
         Shown.Clear()
         Answerer.Start()
         If TypeOf control Is LinkLabel Then
@@ -76,8 +76,8 @@ Public Class FrmMainTests
         Next
     End Sub
 
-    Private Function Text(ByVal name As String) As String
-        Return Window.Controls.Find(name, True)(0).Text
+    Private Function Find(ByVal name As String) As Control
+        Return Window.Controls.Find(name, True)(0)
     End Function
 
     Private Shared Function Entry(ByVal key As String) As RegistryKey
@@ -185,7 +185,7 @@ Public Class FrmMainTests
                          ({"Button15", "Computer Icon Right-Click Menu", """Monitor OFF"""})}
         For Each language In languages
             Click(language(0))
-            Assert.That({Text("TabPage2"), Text("Label1")}, [Is].EqualTo({language(1), language(2)}), language(0))
+            Assert.That({Find("TabPage2").Text, Find("Label1").Text}, [Is].EqualTo({language(1), language(2)}), language(0))
         Next
     End Sub
 

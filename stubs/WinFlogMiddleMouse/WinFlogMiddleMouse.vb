@@ -4,10 +4,11 @@
 Module WinFlogMiddleMouse
     Sub Main()
         Dim line As String = "WinFlogMiddleMouse Mode " & CStr(Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\TorsaNix\WinFlog", "Mode", ""))
-        If String.IsNullOrEmpty(Environment.GetEnvironmentVariable("STUBS_LOG")) Then
+        Dim log As String = Environment.GetEnvironmentVariable("STUBS_LOG")
+        If String.IsNullOrEmpty(log) Then
             Console.WriteLine(line)
         Else
-            IO.File.AppendAllText(Environment.GetEnvironmentVariable("STUBS_LOG"), line & vbLf)
+            IO.File.AppendAllText(log, line & vbLf)
         End If
     End Sub
 End Module
