@@ -8,8 +8,8 @@ Imports Microsoft.Win32
 ''' </summary>
 Public Class FrmMain
     ''' <summary>
-    ''' Returns False when the user declines to create the folder or when any step throws. Returns
-    ''' True only after Save has written the .lnk.
+    ''' Returns False when the user declines to create the folder, or after showing the error when any
+    ''' step throws. Returns True only after Save has written the .lnk.
     ''' </summary>
     Private Function CreateShortCut(ByVal shortcutName As String, ByVal creationDir As String, ByVal targetFullpath As String, ByVal workingDir As String, ByVal iconFile As String, ByVal iconNumber As Integer) As Boolean
         Try
@@ -58,10 +58,11 @@ Public Class FrmMain
 
         Catch e As Exception
 
-            'In the unfortunate event that an exception is thrown, we will return false and catch the unfortunate exception
+            'In the unfortunate event that an exception is thrown, we will show it and return false
 
             'This could happen, for example, if the user attempted to create a shortcut in a part of the file system that they
             'did not have permission to write to!
+            MessageBox.Show("Error: " & e.Message, "WinFlog", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
 
         End Try
@@ -73,11 +74,9 @@ Public Class FrmMain
             ' Cutting six characters drops the trailing "\Local" from the local application data
             ' folder, so C:\Users\name\AppData\Local becomes C:\Users\name\AppData before
             ' "\Roaming\..." is appended. This only holds while that folder path ends in "\Local".
-            CreateShortCut("WinFlog", Mid(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), 1, Len(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)) - 6) & "\Roaming\Microsoft\Internet Explorer\Quick Launch", AppDomain.CurrentDomain.BaseDirectory & "WinFlogTurnOff.exe", AppDomain.CurrentDomain.BaseDirectory, AppDomain.CurrentDomain.BaseDirectory & "\Icon.ico", 0)
-            ' The result of CreateShortCut is not checked. Success is judged by the .lnk being
-            ' present, so a shortcut left over from before also reports success, and no message
-            ' appears when the file is missing.
-            If File.Exists(Mid(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), 1, Len(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)) - 6) & "\Roaming\Microsoft\Internet Explorer\Quick Launch" & "\WinFlog.lnk") Then
+            Dim created As Boolean = CreateShortCut("WinFlog", Mid(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), 1, Len(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)) - 6) & "\Roaming\Microsoft\Internet Explorer\Quick Launch", AppDomain.CurrentDomain.BaseDirectory & "WinFlogTurnOff.exe", AppDomain.CurrentDomain.BaseDirectory, AppDomain.CurrentDomain.BaseDirectory & "\Icon.ico", 0)
+            ' Success needs both the result of CreateShortCut and the .lnk being present.
+            If created AndAlso File.Exists(Mid(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), 1, Len(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)) - 6) & "\Roaming\Microsoft\Internet Explorer\Quick Launch" & "\WinFlog.lnk") Then
                 MessageBox.Show("The setting(s) completed successfully.", "WinFlog", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
 
@@ -261,11 +260,10 @@ Public Class FrmMain
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         Try
-            ' Unlike the Quick Launch button, this relies on the returned shortcut path under the
-            ' Desktop folder to confirm success, so an existing WinFlog.lnk there also reports
-            ' success.
-            CreateShortCut("WinFlog", Environment.GetFolderPath(Environment.SpecialFolder.Desktop), AppDomain.CurrentDomain.BaseDirectory & "WinFlogTurnOff.exe", AppDomain.CurrentDomain.BaseDirectory, AppDomain.CurrentDomain.BaseDirectory & "Icon.ico", 0)
-            If File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.Desktop) & "\WinFlog.lnk") Then
+            ' As with the Quick Launch button, success needs both the result of CreateShortCut and
+            ' the .lnk under the Desktop folder.
+            Dim created As Boolean = CreateShortCut("WinFlog", Environment.GetFolderPath(Environment.SpecialFolder.Desktop), AppDomain.CurrentDomain.BaseDirectory & "WinFlogTurnOff.exe", AppDomain.CurrentDomain.BaseDirectory, AppDomain.CurrentDomain.BaseDirectory & "Icon.ico", 0)
+            If created AndAlso File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.Desktop) & "\WinFlog.lnk") Then
                 MessageBox.Show("The setting(s) completed successfully.", "WinFlog", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception
@@ -388,10 +386,10 @@ Public Class FrmMain
     ''' </summary>
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click, Button14.Click
         Try
-            Dim reg As Microsoft.Win32.RegistryKey
-            reg = My.Computer.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
-            Shell("Taskkill /IM Winflogmiddlemouse.exe /F", vbHide)
-            reg.DeleteValue("WinFlog", False)
+            Using reg As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
+                Shell("Taskkill /IM Winflogmiddlemouse.exe /F", vbHide)
+                reg.DeleteValue("WinFlog", False)
+            End Using
             MessageBox.Show("The setting(s) has been removed", "WinFlog", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
             MessageBox.Show("Error: " & ex.Message, "WinFlog", MessageBoxButtons.OK, MessageBoxIcon.Error)
