@@ -616,7 +616,7 @@ Partial Class FrmMain
         'PictAbout
         '
         Me.PictAbout.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.PictAbout.Image = My.Resources.Resources.blstvertiev3nvqy
+        Me.PictAbout.Image = My.Resources.Resources.about
         Me.PictAbout.Location = New System.Drawing.Point(196, 54)
         Me.PictAbout.Name = "PictAbout"
         Me.PictAbout.Size = New System.Drawing.Size(267, 163)

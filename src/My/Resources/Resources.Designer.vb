@@ -44,9 +44,9 @@ Namespace My.Resources
         '<summary>
         '  Looks up a localized resource of type System.Drawing.Bitmap.
         '</summary>
-        Friend ReadOnly Property blstvertiev3nvqy() As System.Drawing.Bitmap
+        Friend ReadOnly Property about() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject("blstvertiev3nvqy", resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject("about", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
